@@ -29,7 +29,7 @@ Partial Public Class Form1
     ''' DataGridView1 row. In DataGridView1 it is that row's 1-based position in the name-sorted
     ''' DataGridView2.
     ''' </summary>
-    Private Sub DataGridView2_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView2_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
         If e.ColumnIndex = DataGridView2.Columns("Column51").Index Then
             Dim STCELL As Integer = Integer.Parse(DataGridView2.Rows(e.RowIndex).Cells(4).Value)
 
@@ -67,7 +67,7 @@ Partial Public Class Form1
     ''' Appends accepted files to both grids in drop order. It then sorts DataGridView2 by name and
     ''' rewrites DataGridView1 column 4 with each file's sorted position.
     ''' </summary>
-    Private Sub DataGridView2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub DataGridView2_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView2.DragDrop
 
         Dim files As String() = e.Data.GetData(DataFormats.FileDrop)
 
@@ -82,7 +82,7 @@ Partial Public Class Form1
 
             ' "1" adds the file. "2" is only counted as a file the installed AutoCAD cannot open.
             ' Any other result drops the file silently.
-            Select Case Drop_OK.CheckFile(files(fi))
+            Select Case Drop_OK.Drop_Judgement(files(fi))
 
                 Case "1"
 
@@ -131,7 +131,7 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Sub DataGridView2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub DataGridView2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView2.DragEnter
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy ' ファイルをドラッグしている場合のみ受け入れ
@@ -140,14 +140,14 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         ' Both grids are cleared together because each one's column 4 indexes into the other.
         DataGridView1.Rows.Clear()
         DataGridView2.Rows.Clear()
         DATACount.Text = "0"
     End Sub
 
-    Private Sub CheckBox6_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox6_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox6.CheckedChanged
         ' Checked shows the name-sorted list, unchecked the drop-order list. Both grids always
         ' hold the same files.
         If CheckBox6.Checked = True Then
@@ -159,7 +159,7 @@ Partial Public Class Form1
 
         End If
     End Sub
-    Private Sub PRT_Box_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub PRT_Box_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles PRT_Box.SelectedIndexChanged
 
         ' The paper list must be refilled for the new printer before SetPrinterAndPaperSize reads
         ' PAPER_Box.SelectedItem.
@@ -248,7 +248,7 @@ Partial Public Class Form1
         ' turns it grey.
         Me.Memori.ForeColor = Color.Red
     End Sub
-    Private Sub PAPER_Box_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub PAPER_Box_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles PAPER_Box.SelectedIndexChanged
 
         SetPrinterAndPaperSize()
 
@@ -410,11 +410,22 @@ Partial Public Class Form1
     ''' </summary>
     Private Function GetPrinterSettings() As PrinterSettings '//プリンタ名を指定してPrinterSettingsを取得するメソッド
 
-        Return New PrinterSettings() With {
-         .PrinterName = DirectCast(PRT_Box.SelectedItem, String)} '//コンボボックスにより選択されているアイテム
+        ' Under Mono a name that is no installed printer throws here, where .NET Framework hands
+        ' back an invalid printer with no paper sizes; the Catch hands back settings without it.
+        ' Mono also empties the box when a preset names a printer that is not listed, and takes
+        ' Nothing for an invalid printer where .NET Framework takes the default printer.
+        If PRT_Box.SelectedItem Is Nothing Then
+            Return New PrinterSettings()
+        End If
+        Try
+            Return New PrinterSettings() With {
+             .PrinterName = DirectCast(PRT_Box.SelectedItem, String)} '//コンボボックスにより選択されているアイテム
+        Catch
+            Return New PrinterSettings()
+        End Try
     End Function
 
-    Private Sub Memori_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Memori_Click(sender As System.Object, e As System.EventArgs) Handles Memori.Click
         ' A preset needs both a layout name and a button caption. Nothing is written if either is
         ' empty.
         If ComboBox6.Text = "" Then
@@ -473,7 +484,7 @@ Partial Public Class Form1
     ''' CheckedChanged fires on uncheck as well as check, so this also runs when another preset is
     ''' chosen. In that case set1_BOT records False.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub RadioButton1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton1.CheckedChanged
         With My.Settings
 
             TextBox5.Text = .set1_NAME

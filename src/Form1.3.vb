@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' matching write in MEMORY2_W. A field added to one list must also go in the other and in the
     ''' other four presets, or it keeps the previous preset's value when switching.
     ''' </summary>
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged
         With My.Settings
 
             TextBox5.Text = .set2_NAME  '設定名
@@ -117,7 +117,7 @@ Partial Public Class Form1
     ''' restored after the visibility flags. Nothing here changes their visibility, so the order
     ''' makes no difference.
     ''' </summary>
-    Private Sub RadioButton3_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton3_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton3.CheckedChanged
         With My.Settings
 
             TextBox5.Text = .set3_NAME  '設定名
@@ -209,7 +209,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Loads preset 4. Its fields must match MEMORY4_W one for one.
     ''' </summary>
-    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton4.CheckedChanged
         With My.Settings
 
             TextBox5.Text = .set4_NAME  '設定名
@@ -297,7 +297,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Loads preset 5. Its fields must match MEMORY5_W one for one.
     ''' </summary>
-    Private Sub RadioButton5_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton5_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton5.CheckedChanged
         With My.Settings
 
             TextBox5.Text = .set5_NAME  '設定名
@@ -385,10 +385,9 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Loads preset 6. No MEMORY6_W is shown alongside it, so no save for these set6 fields appears
-    ''' here.
+    ''' Loads preset 6. Its fields must match MEMORY6_W one for one.
     ''' </summary>
-    Private Sub RadioButton6_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton6_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton6.CheckedChanged
         With My.Settings
 
             TextBox5.Text = .set6_NAME  '設定名
@@ -435,6 +434,48 @@ Partial Public Class Form1
         End If
 
         Memori.ForeColor = Color.DarkGray
+    End Sub
+
+    ''' <summary>
+    ''' Copies the form into preset 6 in memory only. .set6_BOT is left to the load handler.
+    ''' </summary>
+    Private Sub MEMORY6_W()
+        With My.Settings
+            .set6_NAME = TextBox5.Text
+            .set6_PRT = PRT_Box.SelectedItem  '用紙名
+            .set6_Paper = PAPER_Box.SelectedItem '用紙サイズ
+            .set6_図面 = Option2_0.Checked '図面の向き(B)
+            .set6_OB = Option2_1.Checked    '最大⇔のばす
+            .set6_表示 = Option2_2.Checked  '表示内容
+            .set6_縦 = Option1_0.Checked      '向き　縦
+            .set6_横 = Option1_1.Checked      '向き　横
+            .set6_UPDN = CheckBox1.Checked    '上下を反転
+            .set6_LINE = CheckBox2.Checked    '線の太さを考慮
+            .set6_SHE = ComboBox4.SelectedItem '印刷ﾌﾟﾗｸﾞ
+
+            .set6_FIT = Paper_Fit.Checked '用紙に収める
+            .set6_単位 = ComboBox5.SelectedItem '単位
+            .set6_尺X = TextBox1.Text     '尺X
+            .set6_尺Y = TextBox2.Text     '尺Y
+            .set6_CENT = PRT_center.Checked  '印刷位置を中央
+            .set6_OFX = TextBox3.Text       'オフセット
+            .set6_OFY = TextBox4.Text        'オフセット
+            .set6_LAY = ComboBox6.Text  'レイアウト名
+            .set6_STYLE = ComboBox1.SelectedItem  '印刷スタイル
+
+
+            .set6_尺 = CheckBox3.Visible      'C3 尺度用紙サイズ
+            .set6_PSP = CheckBox4.Visible     'C4 印刷スタイルプログラム
+            .set6_SH = ComboBox4.Visible  '印刷ﾌﾟﾗｸﾞ
+
+            .set6_尺c = CheckBox3.Checked
+            .set6_PSPc = CheckBox4.Checked
+            .set6_PSH = CheckBox5.Checked
+
+
+            .Set6_PDF = ComboBox2.SelectedItem
+        End With
+
     End Sub
 
 End Class

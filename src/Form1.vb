@@ -36,7 +36,7 @@ Partial Public Class Form1
     Friend WithEvents CheckBox8 As CheckBox
     Friend WithEvents ComboBox2 As ComboBox
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim dtnow1 As New System.DateTime
         dtnow1 = System.DateTime.Today
@@ -412,7 +412,9 @@ level1:
 
 
     Private Const WM_NCLBUTTONDOWN As Integer = &HA1
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Declare Function ReleaseCapture Lib "user32.dll" () As Boolean
+    Private Declare Function SendMessage Lib "user32.dll" Alias "SendMessageW" (ByVal hWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         If e.Button = MouseButtons.Left Then
             ' Mouse capture is released first so Windows can take the drag. WM_NCLBUTTONDOWN with
             ' hit-test 2 (HTCAPTION) treats a click on the client area as a click on the title
@@ -422,7 +424,7 @@ level1:
         End If
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
         If e.ColumnIndex = DataGridView1.Columns("Column5").Index Then
             Dim Opside As String = Integer.Parse(DataGridView1.Rows(e.RowIndex).Cells(4).Value)
@@ -462,7 +464,7 @@ level1:
     End Sub
 
     Private Sub DataGridView1_DragDrop(ByVal sender As Object,
-        ByVal e As System.Windows.Forms.DragEventArgs)
+        ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView1.DragDrop
 
         ' DragEnter accepts only file drops, so this array holds file paths.
         Dim files() As String =
@@ -479,7 +481,7 @@ level1:
         For cnt = 0 To files.Length - 1
 
 
-            CHK = Drop_OK.b(files(cnt))
+            CHK = Drop_OK.Drop_Judgement(files(cnt))
             ' Only "1" adds the file. "2" counts it as skipped for the message below, and any
             ' other result drops it without counting.
             If CHK = "1" Then
@@ -528,7 +530,7 @@ level1:
     End Sub
 
     Private Sub DataGridView1_DragEnter(ByVal sender As Object,
-                                 ByVal e As System.Windows.Forms.DragEventArgs)
+                                 ByVal e As System.Windows.Forms.DragEventArgs) Handles DataGridView1.DragEnter
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) = True Then
             'ドラッグされているデータがファイルのときはコピーでドラッグ
