@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' <summary>
 ''' What the tests share. Each test starts with no marker files, the settings at their defaults,
 ''' the setting hand on with "AutoCAD LT 2018" and a scratch folder of plot styles, and puts the
-''' marker files and settings back when it ends.
+''' marker files and settings back when it ends, the settings it saved removed.
 ''' </summary>
 Public MustInherit Class FormTest
     Implements IDisposable
@@ -44,6 +44,10 @@ Public MustInherit Class FormTest
             If markers.ContainsKey(marker) Then File.WriteAllBytes(marker, markers(marker))
         Next
         Directory.Delete(Scratch, True)
+        ' The settings this test process saved.
+        For Each saved In Directory.GetDirectories(Path.GetDirectoryName(Local), "Tests_*", SearchOption.AllDirectories)
+            Directory.Delete(saved, True)
+        Next
         Settings.Reload()
     End Sub
 

@@ -5,15 +5,17 @@ Public Class StartTests
 
     <Fact>
     Public Sub FirstRunStartsTheSevenDayTrialAndFillsTheForm()
+        ' A new install upgrades and saves its settings first, which leaves no AutoCAD release here.
+        Settings.UpdateRequired = True
         Dim form = Start()
         Assert.Contains(Messages, Function(m) m.Contains("残り7日"))
         Assert.True(form.STARTProg.Enabled)
         Assert.Equal(CStr(Today), Settings.KE_PL2)
         Assert.Equal(CStr(Today), File.ReadAllLines(Common)(0))
         Assert.Equal(CStr(Today), File.ReadAllLines(Local)(0))
-        Assert.Equal("AutoCAD LT 2018", form.Label4.Text)
+        Assert.Equal("AutoCAD ???", form.Label4.Text)
+        Assert.Contains(Messages, Function(m) m.Contains("acad.exe"))
         Assert.Contains("同一フォルダにPDFを作成", form.PRT_Box.Items.Cast(Of String))
-        Assert.Contains("acad.CTB", form.ComboBox1.Items.Cast(Of String))
         Assert.True(form.RadioButton1.Checked)
         Assert.Equal("mm", form.Label11.Text)
     End Sub
@@ -42,14 +44,6 @@ Public Class StartTests
         Dim form = Start()
         Assert.Equal(CStr(Today.AddDays(-1)), File.ReadAllLines(Common)(0))
         Assert.Contains("残り6日", form.Text)
-    End Sub
-
-    <Fact>
-    Public Sub WithoutAutoCADTheReleaseIsUnknown()
-        Settings.hand = False
-        Dim form = Start()
-        Assert.Equal("AutoCAD ???", form.Label4.Text)
-        Assert.Contains(Messages, Function(m) m.Contains("acad.exe"))
     End Sub
 
     <Fact>
