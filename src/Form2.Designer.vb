@@ -42,7 +42,7 @@ Partial Class Form2
         Me.プレビュー.Name = "プレビュー"
         Me.プレビュー.Size = New Size(75, 23)
         Me.プレビュー.TabIndex = 1
-        Me.プレビュー.Text = "登録"
+        Me.プレビュー.Text = "プレビュー"
         Me.TextBox2.Location = New Point(12, 41)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New Size(283, 19)
