@@ -410,10 +410,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Function GetPrinterSettings() As PrinterSettings '//プリンタ名を指定してPrinterSettingsを取得するメソッド
 
-        ' Under Mono a name that is no installed printer throws here, where .NET Framework hands
+        ' Two Mono differences from .NET Framework. A preset naming a printer that is not listed
+        ' empties the box, and Mono takes Nothing as an invalid printer where .NET Framework takes
+        ' the default one. A name that is no installed printer throws, where .NET Framework hands
         ' back an invalid printer with no paper sizes; the Catch hands back settings without it.
-        ' Mono also empties the box when a preset names a printer that is not listed, and takes
-        ' Nothing for an invalid printer where .NET Framework takes the default printer.
         If PRT_Box.SelectedItem Is Nothing Then
             Return New PrinterSettings()
         End If
