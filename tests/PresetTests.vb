@@ -24,6 +24,7 @@ Public Class PresetTests
         Dim again = Start()
         Assert.True(again.RadioButton6.Checked)
         Assert.Equal("A3縦", again.RadioButton6.Text)
+        Assert.Equal("設定1", again.RadioButton1.Text)
         Assert.Equal("同一フォルダにPDFを作成", again.PRT_Box.SelectedItem)
         Assert.Equal(again.PAPER_Box.Items(3), again.PAPER_Box.SelectedItem)
         Assert.True(again.Option1_0.Checked)

@@ -15,12 +15,12 @@ Namespace My
             End If
         End Sub
 
-        ' Mono reads a setting from the file when it is first used, and writes one that still holds
-        ' its default as an empty value. Every setting is read before a Save, so that one first used
-        ' after it still holds its default rather than an empty value.
+        ' Mono writes a setting that was never assigned as an empty value, even when it holds its
+        ' default. Every setting is assigned its own value before a Save, so that the file keeps the
+        ' defaults and a later start reads them back rather than empty values.
         Public Overrides Sub Save()
             For Each setting As SettingsProperty In Properties
-                Dim value As Object = Me(setting.Name)
+                Me(setting.Name) = Me(setting.Name)
             Next
             MyBase.Save()
         End Sub
