@@ -30,7 +30,7 @@ Partial Public Class Form1
     ''' DataGridView2.
     ''' </summary>
     Private Sub DataGridView2_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
-        If e.ColumnIndex = DataGridView2.Columns("Column51").Index Then
+        If e.RowIndex >= 0 And e.ColumnIndex = DataGridView2.Columns("Column51").Index Then
             Dim STCELL As Integer = Integer.Parse(DataGridView2.Rows(e.RowIndex).Cells(4).Value)
 
             'DataGridView1Index

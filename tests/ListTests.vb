@@ -26,6 +26,11 @@ Public Class ListTests
     Public Sub DeletingFromEitherGridKeepsTheLinksInStep()
         Dim form = Start()
         Drop(form.DataGridView1, Drawing("b.dwg", "AC1032"), Drawing("a.dwg", "AC1032"), Drawing("c.dwg", "AC1032"))
+        ' On Windows a click on the button column's header comes with the row index -1 and deletes
+        ' nothing. Mono stops it before the event, so each handler is called as the event calls it.
+        For Each grid In {form.DataGridView1, form.DataGridView2}
+            GetType(Form1).GetMethod(grid.Name & "_CellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {grid, New DataGridViewCellEventArgs(0, -1)})
+        Next
         Assert.Equal("b(2) a(1) c(3)", Links(form.DataGridView1))
         Assert.Equal("a(2) b(1) c(3)", Links(form.DataGridView2))
         Raise(form.DataGridView2, "OnCellContentClick", New DataGridViewCellEventArgs(0, 0))
