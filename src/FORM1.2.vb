@@ -206,7 +206,8 @@ Partial Public Class Form1
 
             Try
                 ' PDF output lists both *.CTB and *.STB style files, while printer output lists
-                ' only *.CTB. Any exception leaves ComboBox1 with whatever was added so far.
+                ' only *.CTB. Any exception leaves ComboBox1 with whatever was added so far and
+                ' shows the same message as finding no style file.
                 Dim st() As String = System.IO.Directory.GetFiles(AutoCAD_Version.CAD_PlotStyle, "*.*TB", System.IO.SearchOption.AllDirectories)
 
                 For Each s As String In st
@@ -218,7 +219,7 @@ Partial Public Class Form1
 
                 End If
             Catch
-
+                MsgBox("    AutoCADの起動ファイル「acad.exe」が見つかりません。", MsgBoxStyle.SystemModal, "確認")
             End Try
 
         Else
@@ -235,7 +236,7 @@ Partial Public Class Form1
 
                 End If
             Catch
-
+                MsgBox("    AutoCADの起動ファイル「acad.exe」が見つかりません。", MsgBoxStyle.SystemModal, "確認")
             End Try
 
         End If

@@ -340,7 +340,7 @@ level1:
                     MsgBox("    AutoCADの起動ファイル「acad.exe」が見つかりません。", MsgBoxStyle.SystemModal, "確認")
                 End If
             Catch
-
+                MsgBox("    AutoCADの起動ファイル「acad.exe」が見つかりません。", MsgBoxStyle.SystemModal, "確認")
             End Try
 
         Else
@@ -362,7 +362,7 @@ level1:
                     MsgBox("    AutoCADの起動ファイル「acad.exe」が見つかりません。", MsgBoxStyle.SystemModal, "確認")
                 End If
             Catch
-
+                MsgBox("    AutoCADの起動ファイル「acad.exe」が見つかりません。", MsgBoxStyle.SystemModal, "確認")
             End Try
 
         End If
