@@ -93,12 +93,12 @@ Partial Public Class Form1
                     ' Cell 4 is RowCount + 1 read before the add, i.e. the 1-based row number the
                     ' new DataGridView1 row is about to get. Cells are: 0 delete button caption, 1
                     ' file name, 2 version code, 3 full path, 4 link.
-                    DataGridView2.Rows.Add(New Object() {"削除", myname, Drop_OK.VerCodeX, files(fi), DataGridView2.RowCount + 1})
+                    DataGridView2.Rows.Add(New Object() {"削除", myname, Drop_OK.DrawingVer, files(fi), DataGridView2.RowCount + 1})
 
 
                     ' RowCount is read after the DataGridView2 add, so this equals the value just
                     ' stored there. Both rows get the same number until the renumbering below.
-                    DataGridView1.Rows.Add(New Object() {"削除", myname, Drop_OK.VerCodeX, files(fi), DataGridView2.RowCount})
+                    DataGridView1.Rows.Add(New Object() {"削除", myname, Drop_OK.DrawingVer, files(fi), DataGridView2.RowCount})
 
 
                 Case "2"

@@ -491,9 +491,9 @@ level1:
                 ' Column 4 links the two grids with a 1-based number. In both grids it starts as
                 ' the row's position in drop order. DataGridView1.RowCount is read after the first
                 ' add, so both rows get the same number.
-                DataGridView1.Rows.Add("削除", DrawName, Drop_OK.VerCodeX, files(cnt), DataGridView1.RowCount + 1)
+                DataGridView1.Rows.Add("削除", DrawName, Drop_OK.DrawingVer, files(cnt), DataGridView1.RowCount + 1)
 
-                DataGridView2.Rows.Add("削除", DrawName, Drop_OK.VerCodeX, files(cnt), DataGridView1.RowCount)
+                DataGridView2.Rows.Add("削除", DrawName, Drop_OK.DrawingVer, files(cnt), DataGridView1.RowCount)
 
             ElseIf CHK = "2" Then
                 NODROP = NODROP + 1
