@@ -31,10 +31,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DataGridView2_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
         If e.RowIndex >= 0 And e.ColumnIndex = DataGridView2.Columns("Column51").Index Then
-            Dim STCELL As Integer = Integer.Parse(DataGridView2.Rows(e.RowIndex).Cells(4).Value)
+            Dim Opside As Integer = Integer.Parse(DataGridView2.Rows(e.RowIndex).Cells(4).Value)
 
             'DataGridView1Index
-            Dim ST As String = Integer.Parse(DataGridView1.Rows(DataGridView2.Rows(e.RowIndex).Cells(4).Value - 1).Cells(4).Value)
+            Dim OpsideL As Integer = Integer.Parse(DataGridView1.Rows(DataGridView2.Rows(e.RowIndex).Cells(4).Value - 1).Cells(4).Value)
 
             ' Must run before the DataGridView2 row is removed, since the DataGridView1 index is
             ' read from that row's cell 4.
@@ -44,19 +44,17 @@ Partial Public Class Form1
             DATACount.Text = DataGridView1.RowCount
 
             ' After removal both grids have the same row count, so one index ii walks both.
-            If DataGridView2.RowCount <= 0 Then
-            Else
-                Dim k = DataGridView2.RowCount - 1
+            If DataGridView2.RowCount > 0 Then
                 Dim ii As Integer
                 ' Every link above the removed positions shifts down by one. Example:
                 ' DataGridView1 [b(2), a(1), c(3)] and DataGridView2 [a(2), b(1), c(3)]. Deleting
                 ' a gives DataGridView1 [b(1), c(2)] and DataGridView2 [b(1), c(2)].
-                For ii = 0 To k
-                    If Integer.Parse(DataGridView1.Rows(ii).Cells(4).Value) > ST Then
+                For ii = 0 To DataGridView2.RowCount - 1
+                    If Integer.Parse(DataGridView1.Rows(ii).Cells(4).Value) > OpsideL Then
                         DataGridView1.Rows(ii).Cells(4).Value = DataGridView1.Rows(ii).Cells(4).Value - 1
                     End If
 
-                    If Integer.Parse(DataGridView2.Rows(ii).Cells(4).Value) > STCELL Then
+                    If Integer.Parse(DataGridView2.Rows(ii).Cells(4).Value) > Opside Then
                         DataGridView2.Rows(ii).Cells(4).Value = DataGridView2.Rows(ii).Cells(4).Value - 1
                     End If
                 Next

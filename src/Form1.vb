@@ -427,7 +427,7 @@ level1:
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
 
         If e.RowIndex >= 0 And e.ColumnIndex = DataGridView1.Columns("Column5").Index Then
-            Dim Opside As String = Integer.Parse(DataGridView1.Rows(e.RowIndex).Cells(4).Value)
+            Dim Opside As Integer = Integer.Parse(DataGridView1.Rows(e.RowIndex).Cells(4).Value)
 
             ' Column 4 of the clicked row locates its twin in the sorted grid. That twin's column
             ' 4 gives the drop-order position. Both numbers are read before the rows are removed.
