@@ -70,9 +70,8 @@ Partial Public Class Form1
         Dim files As String() = e.Data.GetData(DataFormats.FileDrop)
 
         Dim myname As String
-        Dim mecount As Integer = 0
+        Dim NODROP As Integer = 0
         Dim myID As Integer
-        Dim mynumber As String
         Dim fi As Integer
 
 
@@ -100,7 +99,7 @@ Partial Public Class Form1
 
 
                 Case "2"
-                    mecount = mecount + 1
+                    NODROP = NODROP + 1
 
             End Select
 
@@ -115,16 +114,15 @@ Partial Public Class Form1
         For fi = 0 To DataGridView2.RowCount - 1
 
             myID = Integer.Parse(DataGridView2.Rows(fi).Cells(4).Value)
-            mynumber = (fi + 1).ToString
 
-            DataGridView1.Rows(myID - 1).Cells(4).Value = mynumber
+            DataGridView1.Rows(myID - 1).Cells(4).Value = (fi + 1).ToString
         Next
 
         DATACount.Text = DataGridView2.RowCount
 
-        If mecount > 0 Then
+        If NODROP > 0 Then
 
-            MsgBox("        ご使用中のAutoCADでは開けないファイルが存在します。" & vbCrLf & vbCrLf & "           " & mecount & " ファイル 読み飛ばしました。", MsgBoxStyle.SystemModal, "確認")
+            MsgBox("        ご使用中のAutoCADでは開けないファイルが存在します。" & vbCrLf & vbCrLf & "           " & NODROP & " ファイル 読み飛ばしました。", MsgBoxStyle.SystemModal, "確認")
 
         End If
 

@@ -473,8 +473,7 @@ level1:
         Dim DrawName As String
         Dim NODROP As Integer = 0
         Dim CHK As String
-        Dim Acheck As Integer
-        Dim checkbuf As String
+        Dim myID As Integer
 
         Dim cnt As Integer
 
@@ -510,10 +509,9 @@ level1:
 
         For cnt = 0 To DataGridView2.RowCount - 1
 
-            Acheck = Integer.Parse(DataGridView2.Rows(cnt).Cells(4).Value)
-            checkbuf = (cnt + 1).ToString
+            myID = Integer.Parse(DataGridView2.Rows(cnt).Cells(4).Value)
 
-            DataGridView1.Rows(Acheck - 1).Cells(4).Value = checkbuf
+            DataGridView1.Rows(myID - 1).Cells(4).Value = (cnt + 1).ToString
 
 
         Next
