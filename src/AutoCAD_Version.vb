@@ -1,11 +1,11 @@
 Module AutoCAD_Version
     Public AutoCAD_Ver As String       '使用中のAutoCADのリリース名
-    Public CADpass As String           'AutoCADの起動ファイル
+    Public CADpath As String           'AutoCADの起動ファイル
     Public CAD_PlotStyle As String     '印刷スタイルのフォルダ
 
     ''' <summary>
     ''' Each sub-folder of folder that holds exeName is an installed release, named by that
-    ''' sub-folder. The newest name wins and sets CADpass and CAD_PlotStyle. With none found, ""
+    ''' sub-folder. The newest name wins and sets CADpath and CAD_PlotStyle. With none found, ""
     ''' is returned and nothing changes.
     ''' </summary>
     Public Function CAD_Ver(folder As String, exeName As String) As String
@@ -19,7 +19,7 @@ Module AutoCAD_Version
             End If
         Next
         If CAD_Ver <> "" Then
-            CADpass = System.IO.Path.Combine(folder, CAD_Ver, exeName)
+            CADpath = System.IO.Path.Combine(folder, CAD_Ver, exeName)
             CAD_PlotStyle = System.IO.Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData), "Autodesk", CAD_Ver)
         End If
     End Function

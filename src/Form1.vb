@@ -235,7 +235,7 @@ level1:
 
         Label4.ForeColor = Color.LightSteelBlue
 
-        Form2.TextBox2.Text = AutoCAD_Version.CADpass
+        Form2.TextBox2.Text = AutoCAD_Version.CADpath
         Form2.TextBox3.Text = AutoCAD_Version.CAD_PlotStyle
 
         Form2.RadioButton2.Checked = My.Settings.hand
@@ -267,7 +267,7 @@ level1:
             End If
         Else
 
-            AutoCAD_Version.CADpass = My.Settings.CAD
+            AutoCAD_Version.CADpath = My.Settings.CAD
             AutoCAD_Version.CAD_PlotStyle = My.Settings.PLOT
 
             AutoCAD_Version.AutoCAD_Ver = My.Settings.Ver

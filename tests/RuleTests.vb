@@ -23,15 +23,15 @@ Public Class RuleTests
         File.WriteAllText(Path.Combine(Scratch, "AutoCAD LT 2017", "acadlt.exe"), "")
         File.WriteAllText(Path.Combine(Scratch, "AutoCAD LT 2019", "acadlt.exe"), "")
         Assert.Equal("AutoCAD LT 2019", AutoCAD_Version.CAD_Ver(Scratch, "acadlt.exe"))
-        Assert.Equal(Path.Combine(Scratch, "AutoCAD LT 2019", "acadlt.exe"), AutoCAD_Version.CADpass)
+        Assert.Equal(Path.Combine(Scratch, "AutoCAD LT 2019", "acadlt.exe"), AutoCAD_Version.CADpath)
         Assert.Equal(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Autodesk", "AutoCAD LT 2019"), AutoCAD_Version.CAD_PlotStyle)
     End Sub
 
     <Fact>
     Public Sub CAD_VerFindsNothingWithoutTheFolderOrTheProgram()
-        AutoCAD_Version.CADpass = "before"
+        AutoCAD_Version.CADpath = "before"
         Assert.Equal("", AutoCAD_Version.CAD_Ver(Path.Combine(Scratch, "none"), "acad.exe"))
         Assert.Equal("", AutoCAD_Version.CAD_Ver(Scratch, "acad.exe"))
-        Assert.Equal("before", AutoCAD_Version.CADpass)
+        Assert.Equal("before", AutoCAD_Version.CADpath)
     End Sub
 End Class
