@@ -443,7 +443,7 @@ Partial Public Class Form1
                 Case "System.Windows.Forms.RadioButton"
                     If DirectCast(ctl, RadioButton).Checked = True Then
 
-                        Select Case ctl.Name()
+                        Select Case ctl.Name
                             Case "RadioButton1"
                                 RadioButton1.Text = TextBox5.Text
                                 MEMORY1_W()

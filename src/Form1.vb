@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Drawing.Printing
 
 Partial Public Class Form1
